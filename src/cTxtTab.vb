@@ -2,6 +2,7 @@ Public Class cTxtTab
     Private aItem() As String
     Public Sub New()
 
+        Me.aItem = New String() {}
     End Sub
     Public Sub New(ByVal v_Items() As String)
 

@@ -38,6 +38,8 @@ Public Class RuleTests
         Assert.Equal(New String() {"a", "b", "2", "3", "e"}, {pTab(0), pTab(1), pTab(2), pTab(3), pTab(4)})
 
         Dim pNew As New cTxtTab()
+        Assert.Equal(0, pNew.Count)
+        Assert.Equal("1", pNew(1))
         pNew(1) = "x"
         Assert.Equal("0", pNew(0))
     End Sub
