@@ -294,6 +294,9 @@ Public Class frmMain
     Private Sub cboSlot_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboSlot.SelectedIndexChanged
         ' sGameDir is joined without a separator, so it must already end with one.
         sSlot = sGameDir & cboSlot.SelectedItem
+        ' The previous slot's data is dropped, so a slot that does not load saves nothing under
+        ' the new name.
+        pSlot = Nothing
         LoadSlot()
 
     End Sub

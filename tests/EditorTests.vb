@@ -92,6 +92,9 @@ Public Class EditorTests
         pForm.cboSlot.SelectedIndex = 3
         Assert.Equal(987654D, pForm.numMoney.Value)
         Assert.Equal("人物己", pForm.lstRole.Items(0))
+        ' Nor does Save write the shown slot under the missing file's name.
+        pForm.mnuSave.PerformClick()
+        Assert.False(File.Exists(Path.Combine(sDir, "APPARE04.SAV")))
     End Sub
 
     <Fact>
