@@ -27,16 +27,12 @@ Public Class cIdx
         HexFmt = "{0:X" & HexLen & "}"
     End Sub
     Public Function sDec(ByVal v_Index As UInteger) As String
-        Dim Result As String
 
-        Result = String.Format(DecFmt, v_Index)
-        Return Result
+        Return String.Format(DecFmt, v_Index)
     End Function
     Public Function sHex(ByVal v_Index As UInteger) As String
-        Dim Result As String
 
-        Result = String.Format(HexFmt, v_Index)
-        Return Result
+        Return String.Format(HexFmt, v_Index)
     End Function
     ''' <summary>
     ''' Lists DataLen bytes with the low byte first. Example: 300 with DataLen 2 gives "2C 01".
