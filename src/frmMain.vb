@@ -47,12 +47,12 @@ Public Class frmMain
 
         Dim pIdx As cIdx
         ' The argument is the highest row index, matching the loop bound below.
-        pIdx = New cIdx(63)
+        pIdx = New cIdx(cRole.qMagic - 1)
         Dim pLvi As ListViewItem
         Dim iIndex As Integer
 
         lvwMagic.Items.Clear()
-        For iIndex = 0 To 63
+        For iIndex = 0 To cRole.qMagic - 1
             pLvi = New ListViewItem()
             pLvi.Text = pIdx.sIndex(iIndex)
             pLvi.SubItems.Add(aMagicName(iIndex))
@@ -83,10 +83,10 @@ Public Class frmMain
         lvwSkill.Columns.Add("未知", 42, HorizontalAlignment.Right)
         lvwSkill.Columns.Add("未知", 40, HorizontalAlignment.Right)
 
-        pIdx = New cIdx(42)
+        pIdx = New cIdx(cRole.qSkill - 1)
 
         lvwSkill.Items.Clear()
-        For iIndex = 0 To 42
+        For iIndex = 0 To cRole.qSkill - 1
             pLvi = New ListViewItem()
             pLvi.Text = pIdx.sIndex(iIndex)
             pLvi.SubItems.Add(aSkillName(iIndex))
@@ -127,10 +127,10 @@ Public Class frmMain
         lvwEquip.Columns.Add("特效", 40)
         lvwEquip.Columns.Add("适用人物", 120, HorizontalAlignment.Center)
 
-        pIdx = New cIdx(196)
+        pIdx = New cIdx(cSlot.qEquip - 1)
 
         lvwEquip.Items.Clear()
-        For iIndex = 0 To 196
+        For iIndex = 0 To cSlot.qEquip - 1
             pLvi = New ListViewItem()
             pLvi.Text = pIdx.sIndex(iIndex)
             pLvi.SubItems.Add(sEquipName(iIndex))
@@ -170,10 +170,10 @@ Public Class frmMain
         lvwGoods.Columns.Add("说明", 200)
         lvwGoods.Columns.Add("未知", 42, HorizontalAlignment.Right)
 
-        pIdx = New cIdx(79)
+        pIdx = New cIdx(cSlot.qGoods - 1)
 
         lvwGoods.Items.Clear()
-        For iIndex = 0 To 79
+        For iIndex = 0 To cSlot.qGoods - 1
             pLvi = New ListViewItem()
             pLvi.Text = pIdx.sIndex(iIndex)
             pLvi.SubItems.Add(aGoodsName(iIndex))
@@ -504,7 +504,7 @@ Public Class frmMain
         End If
     End Sub
 
-    Private Sub lvwRace_ColumnClick(sender As Object, e As EventArgs) Handles lvwRace.ColumnClick
+    Private Sub lvwRace_ColumnClick(sender As Object, e As ColumnClickEventArgs) Handles lvwRace.ColumnClick
         ' Column 1 (the name) is compared as text and every other column as a number. Sort() is
         ' needed to reapply the order after the sorter settings change.
         pLviSorter.ColumnClick(e)
